@@ -3,9 +3,7 @@ Imports LMWebCreatorKernelRes10
 Imports System.ComponentModel
 Imports LMHyp
 Imports System.Drawing
-<ClassInterface(ClassInterfaceType.None), _
-Guid("71006122-8F09-4C53-A2BC-32DABB33AA95"), _
-ComClass("71006122-8F09-4C53-A2BC-32DABB33AA95", "49E97674-FFD6-4EAE-9F2B-94E8234F3B40", "B7E42F9C-3CC1-4A5E-9A49-71E72EC138D3")> _
+<ComClass("71006122-8F09-4C53-A2BC-32DABB33AA95", "49E97674-FFD6-4EAE-9F2B-94E8234F3B40", "B7E42F9C-3CC1-4A5E-9A49-71E72EC138D3")> _
 Public Class NETComClass
     Inherits ClassBasePropertiesObject
 #Region "Property descriptor class"
